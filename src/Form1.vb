@@ -46,10 +46,10 @@ Friend Class Form1
 
 		ii = 0
 		jj = 0
-		' jj ends at the last backslash, which marks where the file name starts.
+		' jj ends at the last directory separator, which marks where the file name starts.
 		Do While ii <> Len(gfile)
 			ii = ii + 1
-			If Mid(gfile, ii, 1) = "\" Then jj = ii 'find where dir begins
+			If Mid(gfile, ii, 1) = IO.Path.DirectorySeparatorChar Then jj = ii 'find where dir begins
 			If Mid(gfile, ii, 1) = "." Then kk = ii 'find where extension begins
 		Loop 
 		If jj = 0 Then
