@@ -38,18 +38,20 @@ Public Class Form1Tests
         timer.Dispose()
     End Sub
 
-    Private Function Lines(tool As String) As String()
-        Return {tool & " -p """ & Path.Combine(dir, "a.txt") & """ -q",
-                tool & " -p """ & Path.Combine(dir, "b.TXT") & """ -q"}
-    End Function
+    ' cms.bat, in the sample's folder, holds just the lines for a.txt and b.TXT, in any order.
+    Private Sub AssertWritten(tool As String)
+        Dim expected = {tool & " -p """ & Path.Combine(dir, "a.txt") & """ -q",
+                        tool & " -p """ & Path.Combine(dir, "b.TXT") & """ -q"}
+        Dim written = File.ReadAllLines(Path.Combine(dir, "cms.bat"))
+        Assert.Equal(expected.OrderBy(Function(s) s), written.OrderBy(Function(s) s))
+    End Sub
 
     <Fact>
     Public Sub GoListsFilesOfTheSampleTypeWithTheProgram()
         form.dlgFileOpen.FileName = Path.Combine(dir, "a.txt")
         form.dlgeFileOpen.FileName = Path.Combine(dir, "tool.exe")
         PressGo(True, True)
-        Dim written = File.ReadAllLines(Path.Combine(dir, "cms.bat"))
-        Assert.Equal(Lines("""" & Path.Combine(dir, "tool.exe") & """").OrderBy(Function(s) s), written.OrderBy(Function(s) s))
+        AssertWritten("""" & Path.Combine(dir, "tool.exe") & """")
         Assert.EndsWith(vbCrLf & "2 files selected", form.Text5.Text)
     End Sub
 
@@ -57,8 +59,7 @@ Public Class Form1Tests
     Public Sub GoWithNoProgramWritesThePlaceholder()
         form.dlgFileOpen.FileName = Path.Combine(dir, "a.txt")
         PressGo(True, False)
-        Dim written = File.ReadAllLines(Path.Combine(dir, "cms.bat"))
-        Assert.Equal(Lines("%1%").OrderBy(Function(s) s), written.OrderBy(Function(s) s))
+        AssertWritten("%1%")
     End Sub
 
     <Fact>
