@@ -101,7 +101,10 @@ Friend Class Form1
         dlgFileOpen.Title = "Open file of types to list"
         dlgFileOpen.DefaultExt = "*.*"
         dlgFileOpen.Filter = "All files (*.*)|*.*"
-        dlgFileOpen.ShowDialog()
+        If dlgFileOpen.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
+            getfile = ""
+            Exit Function
+        End If
         gfile = dlgFileOpen.FileName 'get file path if valid
         ' On cancel or a missing path this returns "", which the caller treats as no choice.
         If Not IO.File.Exists(gfile) Then
@@ -123,7 +126,10 @@ Err_glistx:
         dlgeFileOpen.Title = "Open EXE file to run"
         dlgeFileOpen.DefaultExt = "*.exe"
         dlgeFileOpen.Filter = "exe files (*.exe)|*.exe"
-        dlgeFileOpen.ShowDialog()
+        If dlgeFileOpen.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
+            getefile = ""
+            Exit Function
+        End If
         ename = dlgeFileOpen.FileName 'get program file path if valid
         If Not IO.File.Exists(ename) Then
             getefile = ""

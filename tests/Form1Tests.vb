@@ -58,6 +58,8 @@ Public Class Form1Tests
     <Fact>
     Public Sub GoWithNoProgramWritesThePlaceholder()
         form.dlgFileOpen.FileName = Path.Combine(dir, "a.txt")
+        ' The program dialog still holds an earlier choice; cancel must not bring it back.
+        form.dlgeFileOpen.FileName = Path.Combine(dir, "tool.exe")
         PressGo(True, False)
         AssertWritten("%1%")
     End Sub
@@ -65,7 +67,10 @@ Public Class Form1Tests
     <Fact>
     Public Sub GoWithNoSampleDoesNothing()
         form.Text5.Text = "before"
-        PressGo(False)
+        ' The sample dialog still holds an earlier choice; cancel must not reuse it. The second
+        ' answer cancels the program dialog, should one open.
+        form.dlgFileOpen.FileName = Path.Combine(dir, "a.txt")
+        PressGo(False, False)
         Assert.False(File.Exists(Path.Combine(dir, "cms.bat")))
         Assert.Equal("before", form.Text5.Text)
     End Sub
