@@ -80,9 +80,9 @@ Friend Class Form1
         TheFiles = System.IO.Directory.GetFiles(System.IO.Path.GetDirectoryName(gfile))
 		'Loop through the files
 		For Each d1 In TheFiles
-			' Only the last three characters are compared, ignoring case, so "a.JPG" matches
-			' "b.jpg", and "x.html" also matches "y.xhtml". The sample file itself always matches.
-			If LCase(Microsoft.VisualBasic.Right(d1, 3)) = LCase(Microsoft.VisualBasic.Right(gfile, 3)) Then
+			' Extensions are compared, ignoring case, so "a.JPG" matches "b.jpg" but "x.html"
+			' does not match "y.xhtml". The sample file itself always matches.
+			If LCase(System.IO.Path.GetExtension(d1)) = LCase(System.IO.Path.GetExtension(gfile)) Then
 				l = l + 1
                 pl = ename + " " + TextBox1.Text + " " + Chr(34) + d1 + Chr(34) + " " + TextBox2.Text
                 PrintLine(filenop, pl)
