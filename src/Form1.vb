@@ -101,12 +101,12 @@ Friend Class Form1
         dlgFileOpen.Title = "Open file of types to list"
         dlgFileOpen.DefaultExt = "*.*"
         dlgFileOpen.Filter = "All files (*.*)|*.*"
+        ' On cancel or a missing path this returns "", which the caller treats as no choice.
         If dlgFileOpen.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
             getfile = ""
             Exit Function
         End If
         gfile = dlgFileOpen.FileName 'get file path if valid
-        ' On cancel or a missing path this returns "", which the caller treats as no choice.
         If Not IO.File.Exists(gfile) Then
             getfile = ""
             Exit Function
