@@ -68,7 +68,7 @@ Friend Class Form1
             ename = "%1%"
         Else
             ' Quotes keep a program path with spaces as one item.
-            ename = Chr(34) + ename + Chr(34)
+            ename = ControlChars.Quote + ename + ControlChars.Quote
         End If
         l = 0
         pfile = fstem & "cms.bat"
@@ -84,14 +84,14 @@ Friend Class Form1
 			' does not match "y.xhtml". The sample file itself always matches.
 			If LCase(System.IO.Path.GetExtension(d1)) = LCase(System.IO.Path.GetExtension(gfile)) Then
 				l = l + 1
-                pl = ename + " " + TextBox1.Text + " " + Chr(34) + d1 + Chr(34) + " " + TextBox2.Text
+                pl = ename + " " + TextBox1.Text + " " + ControlChars.Quote + d1 + ControlChars.Quote + " " + TextBox2.Text
                 PrintLine(filenop, pl)
-                Text5.Text = Text5.Text + Chr(13) + Chr(10) + pl
+                Text5.Text = Text5.Text + vbCrLf + pl
 
 			End If
 		Next
 		FileClose(filenop)
-		Text5.Text = Text5.Text + Chr(13) + Chr(10) + CStr(l) + " files selected"
+		Text5.Text = Text5.Text + vbCrLf + CStr(l) + " files selected"
 		Me.Refresh()
 	End Sub
 
