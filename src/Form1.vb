@@ -97,7 +97,7 @@ Friend Class Form1
 
     Public Function getfile() As String
         ' Open file to read from
-        On Error GoTo err_glistx
+        On Error GoTo Err_getfile
         dlgFileOpen.Title = "Open file of types to list"
         dlgFileOpen.DefaultExt = "*.*"
         dlgFileOpen.Filter = "All files (*.*)|*.*"
@@ -114,14 +114,14 @@ Friend Class Form1
         getfile = gfile
         Exit Function
 
-Err_glistx:
+Err_getfile:
         getfile = ""
         Exit Function
     End Function
 
     Public Function getefile() As String
         ' Open file to read from
-        On Error GoTo err_glcodex
+        On Error GoTo Err_getefile
 
         dlgeFileOpen.Title = "Open EXE file to run"
         dlgeFileOpen.DefaultExt = "*.exe"
@@ -138,7 +138,7 @@ Err_glistx:
         getefile = ename
         Exit Function
 
-Err_glcodex:
+Err_getefile:
         getefile = ""
         Exit Function
     End Function
