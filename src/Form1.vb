@@ -55,7 +55,7 @@ Friend Class Form1
 		If jj = 0 Then
             fstem = ""
         Else
-            ' This keeps the trailing backslash: "C:\data\a.txt" gives "C:\data\".
+            ' This keeps the trailing separator: "C:\data\a.txt" gives "C:\data\".
             fstem = Microsoft.VisualBasic.Left(gfile, jj)
         End If
 
